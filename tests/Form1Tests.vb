@@ -1,5 +1,6 @@
 ' Every test drives Form1 as the program joins it, with the usbcunet.dll stand-in built from
-' stubs/usbcunet.c. The stand-in's memory file is shared process state, so tests run one at a time.
+' stubs/usbcunet.c. USBCUNET_MEM, which names the stand-in's memory, is process-wide, so tests run
+' one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class Form1Tests
