@@ -6,6 +6,7 @@
 Public Class Form1Tests
     Implements IDisposable
 
+    Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
     Private ReadOnly MemFile As String = IO.Path.GetTempFileName()
     Private ReadOnly Form As New Form1()
 
@@ -21,7 +22,7 @@ Public Class Form1Tests
 
     ' One tick of the polling timer, through the Tick event that Form1 handles.
     Private Sub Tick()
-        GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.Timer1, {EventArgs.Empty})
+        GetType(Timer).GetMethod("OnTick", Hidden).Invoke(Form.Timer1, {EventArgs.Empty})
     End Sub
 
     ' Sets the switch box's 32 input points 2072 to 2103, point 2072 in bit 0.
@@ -32,9 +33,8 @@ Public Class Form1Tests
     <Fact>
     Public Sub TheProgramsStartMakesForm1ItsMainWindow()
         Dim app As New Cunet_CUIO_SwBox.My.MyApplication()
-        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        GetType(Cunet_CUIO_SwBox.My.MyApplication).GetMethod("OnCreateMainForm", flags).Invoke(app, Nothing)
-        Dim mainForm = GetType(Cunet_CUIO_SwBox.My.MyApplication).GetProperty("MainForm", flags).GetValue(app)
+        GetType(Cunet_CUIO_SwBox.My.MyApplication).GetMethod("OnCreateMainForm", Hidden).Invoke(app, Nothing)
+        Dim mainForm = GetType(Cunet_CUIO_SwBox.My.MyApplication).GetProperty("MainForm", Hidden).GetValue(app)
         Assert.IsType(Of Form1)(mainForm)
         mainForm.Dispose()
     End Sub
@@ -60,7 +60,7 @@ Public Class Form1Tests
                                     For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                         If box IsNot Form Then
                                             ' Mono's message box keeps its text in this field.
-                                            Dim text = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)
+                                            Dim text = box.GetType().GetField("msgbox_text", Hidden).GetValue(box)
                                             shown.Add(box.Text & ": " & CStr(text))
                                             box.Close()
                                         End If
