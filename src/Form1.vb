@@ -32,6 +32,7 @@ Public Class Form1
 
     Private Sub Button_Start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Start.Click
         Dim Ret As Integer
+        Dim TimerInt_Val As Integer
 
         Ret = cunet_usb_open()
         If Button_Start.Text = "Start" Then            'Start Button
@@ -45,8 +46,8 @@ Public Class Form1
                 Panel1.Enabled = True
                 '' ##### Thread 1 Execute
                 RunAble = True
-                ' The combo box is editable, so this text must parse as a whole number.
-                Timer1.Interval = CInt(ComboBox_TimerInt.Text)
+                ' The combo box is editable; text that is not a whole number above 0 keeps the last interval.
+                If Integer.TryParse(ComboBox_TimerInt.Text, TimerInt_Val) AndAlso TimerInt_Val > 0 Then Timer1.Interval = TimerInt_Val
                 Timer1.Enabled = True
                 OldTime = Date.Now
 
@@ -78,6 +79,7 @@ Public Class Form1
         Dim DswVal As Integer
         Dim Processing_Time As New Stopwatch()
         Dim TimerInt_Time As TimeSpan
+        Dim TimerInt_Val As Integer
 
         Processing_Time = New Stopwatch()
         ' The timer is stopped while a tick runs so ticks cannot pile up; leaving early below
@@ -184,20 +186,19 @@ Public Class Form1
 
         '' ##### Processing Time
         Processing_Time.Stop()
-        ' Milliseconds is only the millisecond part of the time span, so it reads 0 to 999.
-        ToolStripStatusLabel2.Text = Processing_Time.Elapsed.Milliseconds.ToString("D4") + "msec"
+        ToolStripStatusLabel2.Text = Processing_Time.ElapsedMilliseconds.ToString("D4") + "msec"
 
         '' ##### Execute Interval Time
         NowTime = Date.Now
         ' This is tick-to-tick time, so it includes the processing time above.
         TimerInt_Time = NowTime - OldTime
-        ToolStripStatusLabel3.Text = TimerInt_Time.Milliseconds.ToString("D4") + "msec"
+        ToolStripStatusLabel3.Text = CLng(TimerInt_Time.TotalMilliseconds).ToString("D4") + "msec"
         OldTime = NowTime
 
 
         ' The interval is re-read every tick, so a new combo box value takes effect on the next
-        ' tick.
-        Timer1.Interval = CInt(ComboBox_TimerInt.Text)
+        ' tick; text that is not a whole number above 0 keeps the last interval.
+        If Integer.TryParse(ComboBox_TimerInt.Text, TimerInt_Val) AndAlso TimerInt_Val > 0 Then Timer1.Interval = TimerInt_Val
         Timer1.Enabled = True
     End Sub
 

@@ -52,6 +52,23 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub AnIntervalThatIsNotAWholeNumberAboveZeroKeepsTheLastOne()
+        Form.ComboBox_TimerInt.Text = "100"
+        Form.Button_Start.PerformClick()
+        ' Cleared while running, as when a new value is typed in.
+        Form.ComboBox_TimerInt.Text = ""
+        Tick()
+        Assert.True(Form.Timer1.Enabled)
+        Assert.Equal(100, Form.Timer1.Interval)
+
+        Form.Button_Start.PerformClick()
+        Form.ComboBox_TimerInt.Text = "0"
+        Form.Button_Start.PerformClick()
+        Assert.True(Form.Timer1.Enabled)
+        Assert.Equal(100, Form.Timer1.Interval)
+    End Sub
+
+    <Fact>
     Public Sub StartWithTheAdapterUnpluggedSaysSoAndStaysStopped()
         Environment.SetEnvironmentVariable("USBCUNET_MEM", Nothing)
         Dim shown As New List(Of String)
