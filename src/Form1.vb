@@ -81,7 +81,6 @@ Public Class Form1
         Dim TimerInt_Time As TimeSpan
         Dim TimerInt_Val As Integer
 
-        Processing_Time = New Stopwatch()
         ' The timer is stopped while a tick runs so ticks cannot pile up; leaving early below
         ' keeps it stopped.
         Timer1.Enabled = False
@@ -152,18 +151,14 @@ Public Class Form1
             Select Case DswVal
                 Case 1
                     GreenCount = 0
-                    Exit Select
                 Case 2
                     YellowCount = 0
-                    Exit Select
                 Case 3
                     RedCount = 0
-                    Exit Select
                 Case Else
                     GreenCount = 0
                     YellowCount = 0
                     RedCount = 0
-                    Exit Select
             End Select
             DispCount()
         Else
