@@ -75,7 +75,7 @@ Public Class Form1
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Static SwChatCount As Integer = 0
+        Static BlinkTickCount As Integer = 0
         Dim DswVal As Integer
         Dim Processing_Time As New Stopwatch()
         Dim TimerInt_Time As TimeSpan
@@ -167,10 +167,10 @@ Public Class Form1
 
 
         '' ##### Cu-net Output
-        SwChatCount += 1
+        BlinkTickCount += 1
         ' Bit 2 of the tick count gives 4 ticks on and 4 ticks off; at 50 msec that is 200 msec
         ' each.
-        If (SwChatCount And &H4) <> &H0 Then
+        If (BlinkTickCount And &H4) <> &H0 Then
             cunet_on(2055)
         Else
             cunet_off(2055)
