@@ -12,7 +12,7 @@ Public Class Form1
     ''' Index 0 is the current sample and index 1 the previous one. Both start at 0, so a switch
     ''' already held at the first tick counts once.
     ''' </summary>
-    Dim CuInStat(2) As Integer
+    Dim CuInStat(1) As Integer
 
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
