@@ -198,7 +198,8 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Called at load to replace the designer's placeholder count text.
+    ''' Shows the three counts; called at load, replacing the designer's placeholder text, and
+    ''' after each count changes.
     ''' </summary>
     Private Sub DispCount()
         '' ##### Display Counter

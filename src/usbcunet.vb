@@ -11,21 +11,21 @@ Imports System.Runtime.InteropServices
 Module usbcunet
 
     ' pointkind for cunet_post_str() funcuion
-    Public Const Cu_Chr As Integer = 1
     ''' <summary>
     ''' The pointkind values are 1, 2, 4 and 8, each a distinct power of two; the native side
     ''' receives them as plain numbers, so they are kept exactly as declared.
     ''' </summary>
+    Public Const Cu_Chr As Integer = 1
     Public Const Cu_Int As Integer = 2
     Public Const Cu_Wrd As Integer = 4
     Public Const Cu_Lng As Integer = 8
 
     ' MKY43 register address
-    Public Const MKY43_SCR As Integer = &H366      ' System setting register
     ''' <summary>
     ''' These offsets are in hex, so MKY43_SCR is 870 decimal; they are chip register addresses, not
     ''' I/O point numbers.
     ''' </summary>
+    Public Const MKY43_SCR As Integer = &H366      ' System setting register
     Public Const MKY43_NFSR As Integer = &H353     ' Network File Setting Register
     Public Const MKY43_FSR As Integer = &H355      ' File Setting Register
     Public Const MKY43_MFR As Integer = &H310      ' Monitor Flag Register
